@@ -1,7 +1,6 @@
 Option Strict Off
 Option Explicit On
 
-Imports EWFAPIC
 Imports EWFAPIC.ALVOZA.EWFAPI
 
 Partial Public Class frmEWFAPITEST
@@ -35,7 +34,6 @@ Partial Public Class frmEWFAPITEST
     End Sub
 
     Private Sub cmdEnable_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdEnable.Click
-        Dim EWFAPI As New ALVOZA.EWFAPI
         Dim t As String
         Dim lngresult As Long
         Dim HResult As String
@@ -74,7 +72,6 @@ Partial Public Class frmEWFAPITEST
     ''' the boxes show what that command left.
     ''' </summary>
     Public Sub EWFUpdate()
-        Dim EWFAPI As New ALVOZA.EWFAPI
         Dim t As String
         Dim strResult As String
         Dim strState As String
@@ -92,7 +89,6 @@ Partial Public Class frmEWFAPITEST
     End Sub
 
     Private Sub cmdDisable_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdDisable.Click
-        Dim EWFAPI As New ALVOZA.EWFAPI
         Dim t As String
         Dim lngresult As Long
         Dim HResult As String
@@ -125,7 +121,6 @@ Partial Public Class frmEWFAPITEST
     End Sub
 
     Private Sub cmdCommit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdCommit.Click
-        Dim EWFAPI As New ALVOZA.EWFAPI
         Dim t As String
         Dim lngresult As Long
         Dim HResult As String
@@ -156,7 +151,6 @@ Partial Public Class frmEWFAPITEST
     End Sub
 
     Private Sub cmdCDL_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdCDL.Click
-        Dim EWFAPI As New ALVOZA.EWFAPI
         Dim t As String
         Dim lngresult As Long
         Dim HResult As String
@@ -186,7 +180,6 @@ Partial Public Class frmEWFAPITEST
     End Sub
 
     Private Sub cmdClear_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdClear.Click
-        Dim EWFAPI As New ALVOZA.EWFAPI
         Dim t As String
         Dim lngresult As Long
         Dim HResult As String

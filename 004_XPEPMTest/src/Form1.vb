@@ -17,22 +17,18 @@ Public Class Form1
     ''' the device at once.
     ''' </summary>
     Private Sub cmdRestart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRestart.Click
-        Dim oemapi As New XPEPMCLass.ALVOZA.XPEMAPI
         XPEPMCLass.ALVOZA.XPEMAPI.XPE_ReStart()
     End Sub
 
     Private Sub cmdShutdown_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdShutdown.Click
-        Dim oemapi As New XPEPMCLass.ALVOZA.XPEMAPI
         XPEPMCLass.ALVOZA.XPEMAPI.XPE_Shutdown()
     End Sub
 
     Private Sub cmdHib_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdHib.Click
-        Dim oemapi As New XPEPMCLass.ALVOZA.XPEMAPI
         XPEPMCLass.ALVOZA.XPEMAPI.XPE_Hibernate(True)
     End Sub
 
     Private Sub cmdSTBY_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSTBY.Click
-        Dim oemapi As New XPEPMCLass.ALVOZA.XPEMAPI
         XPEPMCLass.ALVOZA.XPEMAPI.XPE_StandBy(True)
     End Sub
 
