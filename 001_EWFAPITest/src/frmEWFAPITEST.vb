@@ -73,18 +73,11 @@ Partial Public Class frmEWFAPITEST
     ''' </summary>
     Public Sub EWFUpdate()
         Dim t As String
-        Dim strResult As String
-        Dim strState As String
-        Dim strCMD As String
 
         t = "C:"
-        strResult = EWFStatus_Type(t)
-        strState = EWFStatus_State(t)
-        strCMD = EWFStatus_Command(t)
-
-        txtType.Text = strResult
-        txtState.Text = strState
-        txtCMD.Text = strCMD
+        txtType.Text = EWFStatus_Type(t)
+        txtState.Text = EWFStatus_State(t)
+        txtCMD.Text = EWFStatus_Command(t)
         Me.Update()
     End Sub
 
