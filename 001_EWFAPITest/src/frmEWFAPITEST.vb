@@ -34,15 +34,15 @@ Partial Public Class frmEWFAPITEST
     End Sub
 
     Private Sub cmdEnable_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdEnable.Click
-        Dim t As String
+        Dim strDrive As String
         Dim lngresult As Long
         Dim HResult As String
         Dim Response As String
 
 
         ' Every button acts on drive C: only, and EWFUpdate reads the same drive.
-        t = "C:"
-        lngresult = EwfEnable(t)
+        strDrive = "C:"
+        lngresult = EwfEnable(strDrive)
         ' Hex of a negative Long gives 16 two's complement digits, so -4294967296 becomes
         ' FFFFFFFF00000000. The cases compare text, so a result whose upper 32 bits are not all
         ' set, zero included, falls through to Failure.
@@ -72,24 +72,24 @@ Partial Public Class frmEWFAPITEST
     ''' the boxes show what that command left.
     ''' </summary>
     Public Sub EWFUpdate()
-        Dim t As String
+        Dim strDrive As String
 
-        t = "C:"
-        txtType.Text = EWFStatus_Type(t)
-        txtState.Text = EWFStatus_State(t)
-        txtCMD.Text = EWFStatus_Command(t)
+        strDrive = "C:"
+        txtType.Text = EWFStatus_Type(strDrive)
+        txtState.Text = EWFStatus_State(strDrive)
+        txtCMD.Text = EWFStatus_Command(strDrive)
         Me.Update()
     End Sub
 
     Private Sub cmdDisable_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdDisable.Click
-        Dim t As String
+        Dim strDrive As String
         Dim lngresult As Long
         Dim HResult As String
         Dim Response As String
 
 
-        t = "C:"
-        lngresult = EwfDisable(t, False)
+        strDrive = "C:"
+        lngresult = EwfDisable(strDrive, False)
         ' This uses the same text match as cmdEnable_Click, so each Case string must stay 16
         ' upper-case hex digits.
         HResult = Hex(lngresult)
@@ -114,14 +114,14 @@ Partial Public Class frmEWFAPITEST
     End Sub
 
     Private Sub cmdCommit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdCommit.Click
-        Dim t As String
+        Dim strDrive As String
         Dim lngresult As Long
         Dim HResult As String
         Dim Response As String
 
 
-        t = "C:"
-        lngresult = EwfCommit(t)
+        strDrive = "C:"
+        lngresult = EwfCommit(strDrive)
         HResult = Hex(lngresult)
 
         Select Case HResult
@@ -144,14 +144,14 @@ Partial Public Class frmEWFAPITEST
     End Sub
 
     Private Sub cmdCDL_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdCDL.Click
-        Dim t As String
+        Dim strDrive As String
         Dim lngresult As Long
         Dim HResult As String
         Dim Response As String
 
 
-        t = "C:"
-        lngresult = EwfCommitandDisableLive(t)
+        strDrive = "C:"
+        lngresult = EwfCommitandDisableLive(strDrive)
         HResult = Hex(lngresult)
         Select Case HResult
             Case "FFFFFFFF00000000"
@@ -173,14 +173,14 @@ Partial Public Class frmEWFAPITEST
     End Sub
 
     Private Sub cmdClear_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdClear.Click
-        Dim t As String
+        Dim strDrive As String
         Dim lngresult As Long
         Dim HResult As String
         Dim Response As String
 
 
-        t = "C:"
-        lngresult = EwfClearCommand(t)
+        strDrive = "C:"
+        lngresult = EwfClearCommand(strDrive)
         HResult = Hex(lngresult)
 
         ' This list has no 57 case, so that code reports Failure here.
